@@ -1,0 +1,3 @@
+Public Class setting
+
+End Class
