@@ -29,8 +29,8 @@ Public Class Browser
                 pbStatus.Value = pbStatus.Minimum
             End If
         Else
-            ' A finished load leaves the bar empty.
-            pbStatus.Value = pbStatus.Minimum
+            ' A finished load fills the bar.
+            pbStatus.Value = pbStatus.Maximum
         End If
 
     End Sub
@@ -52,9 +52,8 @@ Public Class Browser
 
             End If
             lblApplicationStatus.Text = "Ready"
-            ' The address box keeps only the host, so pressing Go afterwards loads the site's root
-            ' rather than the page shown.
-            TextBox1.Text = e.Url.Host.ToString
+            ' The address box shows the address of the page shown, so pressing Go afterwards reloads it.
+            TextBox1.Text = e.Url.ToString
             ' Back and forward are disabled after one click and re-enabled here, so each completed
             ' load allows one step either way.
             Button04.Enabled = True
