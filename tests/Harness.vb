@@ -103,10 +103,14 @@ Public Module Harness
                                          SyncLock served
                                              served(path) = Hits(path) + 1
                                          End SyncLock
-                                         Dim page As String = If(path = "/big", New String("x"c, 20000), "Page " & path)
+                                         Dim page As String = If(path = "/big", New String("x"c, 40000), "Page " & path)
                                          Dim body As Byte() = Text.Encoding.UTF8.GetBytes("<html><body>" & page & "</body></html>")
                                          context.Response.ContentLength64 = body.Length
-                                         context.Response.OutputStream.Write(body, 0, body.Length)
+                                         ' In pieces, so that a page is seen to arrive.
+                                         For start As Integer = 0 To body.Length - 1 Step 8192
+                                             context.Response.OutputStream.Write(body, start, Math.Min(8192, body.Length - start))
+                                             Thread.Sleep(20)
+                                         Next
                                          context.Response.Close()
                                      Loop
                                  End Sub)
