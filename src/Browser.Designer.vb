@@ -26,17 +26,17 @@ Partial Class Browser
         Me.sscBrowser = New System.Windows.Forms.StatusStrip
         Me.pbStatus = New System.Windows.Forms.ToolStripProgressBar
         Me.lblApplicationStatus = New System.Windows.Forms.ToolStripStatusLabel
-        Me.Button01 = New System.Windows.Forms.Button
-        Me.TextBox1 = New System.Windows.Forms.TextBox
-        Me.GroupBox1 = New System.Windows.Forms.GroupBox
-        Me.Button07 = New System.Windows.Forms.Button
-        Me.Button06 = New System.Windows.Forms.Button
-        Me.Button02 = New System.Windows.Forms.Button
-        Me.Button05 = New System.Windows.Forms.Button
-        Me.Button04 = New System.Windows.Forms.Button
-        Me.Button03 = New System.Windows.Forms.Button
+        Me.btnGo = New System.Windows.Forms.Button
+        Me.txtAddress = New System.Windows.Forms.TextBox
+        Me.grpAddress = New System.Windows.Forms.GroupBox
+        Me.btnSettings = New System.Windows.Forms.Button
+        Me.btnPrint = New System.Windows.Forms.Button
+        Me.btnGoogle = New System.Windows.Forms.Button
+        Me.btnForward = New System.Windows.Forms.Button
+        Me.btnBack = New System.Windows.Forms.Button
+        Me.btnRefresh = New System.Windows.Forms.Button
         Me.sscBrowser.SuspendLayout()
-        Me.GroupBox1.SuspendLayout()
+        Me.grpAddress.SuspendLayout()
         Me.SuspendLayout()
         '
         'MyBrowser
@@ -78,109 +78,109 @@ Partial Class Browser
         Me.lblApplicationStatus.Size = New System.Drawing.Size(39, 17)
         Me.lblApplicationStatus.Text = "Ready"
         '
-        'Button01
+        'btnGo
         '
-        Me.Button01.BackColor = System.Drawing.Color.Red
-        Me.Button01.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.Button01.Location = New System.Drawing.Point(419, 14)
-        Me.Button01.Name = "Button01"
-        Me.Button01.Size = New System.Drawing.Size(92, 22)
-        Me.Button01.TabIndex = 10
-        Me.Button01.Text = "Go!"
-        Me.Button01.UseVisualStyleBackColor = False
+        Me.btnGo.BackColor = System.Drawing.Color.Red
+        Me.btnGo.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.btnGo.Location = New System.Drawing.Point(419, 14)
+        Me.btnGo.Name = "btnGo"
+        Me.btnGo.Size = New System.Drawing.Size(92, 22)
+        Me.btnGo.TabIndex = 10
+        Me.btnGo.Text = "Go!"
+        Me.btnGo.UseVisualStyleBackColor = False
         '
-        'TextBox1
+        'txtAddress
         '
-        Me.TextBox1.Dock = System.Windows.Forms.DockStyle.Left
-        Me.TextBox1.Location = New System.Drawing.Point(3, 16)
-        Me.TextBox1.Name = "TextBox1"
-        Me.TextBox1.Size = New System.Drawing.Size(410, 20)
-        Me.TextBox1.TabIndex = 13
+        Me.txtAddress.Dock = System.Windows.Forms.DockStyle.Left
+        Me.txtAddress.Location = New System.Drawing.Point(3, 16)
+        Me.txtAddress.Name = "txtAddress"
+        Me.txtAddress.Size = New System.Drawing.Size(410, 20)
+        Me.txtAddress.TabIndex = 13
         '
-        'GroupBox1
+        'grpAddress
         '
-        Me.GroupBox1.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+        Me.grpAddress.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
                     Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.GroupBox1.Controls.Add(Me.Button07)
-        Me.GroupBox1.Controls.Add(Me.Button06)
-        Me.GroupBox1.Controls.Add(Me.Button02)
-        Me.GroupBox1.Controls.Add(Me.Button05)
-        Me.GroupBox1.Controls.Add(Me.Button04)
-        Me.GroupBox1.Controls.Add(Me.Button03)
-        Me.GroupBox1.Controls.Add(Me.TextBox1)
-        Me.GroupBox1.Controls.Add(Me.Button01)
-        Me.GroupBox1.Location = New System.Drawing.Point(4, 0)
-        Me.GroupBox1.Name = "GroupBox1"
-        Me.GroupBox1.Size = New System.Drawing.Size(986, 48)
-        Me.GroupBox1.TabIndex = 14
-        Me.GroupBox1.TabStop = False
-        Me.GroupBox1.Text = "Address"
+        Me.grpAddress.Controls.Add(Me.btnSettings)
+        Me.grpAddress.Controls.Add(Me.btnPrint)
+        Me.grpAddress.Controls.Add(Me.btnGoogle)
+        Me.grpAddress.Controls.Add(Me.btnForward)
+        Me.grpAddress.Controls.Add(Me.btnBack)
+        Me.grpAddress.Controls.Add(Me.btnRefresh)
+        Me.grpAddress.Controls.Add(Me.txtAddress)
+        Me.grpAddress.Controls.Add(Me.btnGo)
+        Me.grpAddress.Location = New System.Drawing.Point(4, 0)
+        Me.grpAddress.Name = "grpAddress"
+        Me.grpAddress.Size = New System.Drawing.Size(986, 48)
+        Me.grpAddress.TabIndex = 14
+        Me.grpAddress.TabStop = False
+        Me.grpAddress.Text = "Address"
         '
-        'Button07
+        'btnSettings
         '
-        Me.Button07.BackColor = System.Drawing.Color.Magenta
-        Me.Button07.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.Button07.Location = New System.Drawing.Point(840, 14)
-        Me.Button07.Name = "Button07"
-        Me.Button07.Size = New System.Drawing.Size(53, 23)
-        Me.Button07.TabIndex = 19
-        Me.Button07.Text = "Settings"
-        Me.Button07.UseVisualStyleBackColor = False
+        Me.btnSettings.BackColor = System.Drawing.Color.Magenta
+        Me.btnSettings.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.btnSettings.Location = New System.Drawing.Point(840, 14)
+        Me.btnSettings.Name = "btnSettings"
+        Me.btnSettings.Size = New System.Drawing.Size(53, 23)
+        Me.btnSettings.TabIndex = 19
+        Me.btnSettings.Text = "Settings"
+        Me.btnSettings.UseVisualStyleBackColor = False
         '
-        'Button06
+        'btnPrint
         '
-        Me.Button06.BackColor = System.Drawing.Color.Blue
-        Me.Button06.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.Button06.Location = New System.Drawing.Point(778, 14)
-        Me.Button06.Name = "Button06"
-        Me.Button06.Size = New System.Drawing.Size(56, 23)
-        Me.Button06.TabIndex = 18
-        Me.Button06.Text = "Print"
-        Me.Button06.UseVisualStyleBackColor = False
+        Me.btnPrint.BackColor = System.Drawing.Color.Blue
+        Me.btnPrint.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.btnPrint.Location = New System.Drawing.Point(778, 14)
+        Me.btnPrint.Name = "btnPrint"
+        Me.btnPrint.Size = New System.Drawing.Size(56, 23)
+        Me.btnPrint.TabIndex = 18
+        Me.btnPrint.Text = "Print"
+        Me.btnPrint.UseVisualStyleBackColor = False
         '
-        'Button02
+        'btnGoogle
         '
-        Me.Button02.BackColor = System.Drawing.Color.Aqua
-        Me.Button02.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.Button02.Location = New System.Drawing.Point(517, 14)
-        Me.Button02.Name = "Button02"
-        Me.Button02.Size = New System.Drawing.Size(72, 22)
-        Me.Button02.TabIndex = 17
-        Me.Button02.Text = "Google it!"
-        Me.Button02.UseVisualStyleBackColor = False
+        Me.btnGoogle.BackColor = System.Drawing.Color.Aqua
+        Me.btnGoogle.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.btnGoogle.Location = New System.Drawing.Point(517, 14)
+        Me.btnGoogle.Name = "btnGoogle"
+        Me.btnGoogle.Size = New System.Drawing.Size(72, 22)
+        Me.btnGoogle.TabIndex = 17
+        Me.btnGoogle.Text = "Google it!"
+        Me.btnGoogle.UseVisualStyleBackColor = False
         '
-        'Button05
+        'btnForward
         '
-        Me.Button05.BackColor = System.Drawing.Color.Yellow
-        Me.Button05.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.Button05.Location = New System.Drawing.Point(717, 14)
-        Me.Button05.Name = "Button05"
-        Me.Button05.Size = New System.Drawing.Size(55, 23)
-        Me.Button05.TabIndex = 16
-        Me.Button05.Text = ">>"
-        Me.Button05.UseVisualStyleBackColor = False
+        Me.btnForward.BackColor = System.Drawing.Color.Yellow
+        Me.btnForward.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.btnForward.Location = New System.Drawing.Point(717, 14)
+        Me.btnForward.Name = "btnForward"
+        Me.btnForward.Size = New System.Drawing.Size(55, 23)
+        Me.btnForward.TabIndex = 16
+        Me.btnForward.Text = ">>"
+        Me.btnForward.UseVisualStyleBackColor = False
         '
-        'Button04
+        'btnBack
         '
-        Me.Button04.BackColor = System.Drawing.Color.DarkOrange
-        Me.Button04.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.Button04.Location = New System.Drawing.Point(656, 14)
-        Me.Button04.Name = "Button04"
-        Me.Button04.Size = New System.Drawing.Size(55, 23)
-        Me.Button04.TabIndex = 15
-        Me.Button04.Text = "<<"
-        Me.Button04.UseVisualStyleBackColor = False
+        Me.btnBack.BackColor = System.Drawing.Color.DarkOrange
+        Me.btnBack.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.btnBack.Location = New System.Drawing.Point(656, 14)
+        Me.btnBack.Name = "btnBack"
+        Me.btnBack.Size = New System.Drawing.Size(55, 23)
+        Me.btnBack.TabIndex = 15
+        Me.btnBack.Text = "<<"
+        Me.btnBack.UseVisualStyleBackColor = False
         '
-        'Button03
+        'btnRefresh
         '
-        Me.Button03.BackColor = System.Drawing.Color.Lime
-        Me.Button03.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.Button03.Location = New System.Drawing.Point(595, 14)
-        Me.Button03.Name = "Button03"
-        Me.Button03.Size = New System.Drawing.Size(55, 23)
-        Me.Button03.TabIndex = 14
-        Me.Button03.Text = "Refresh"
-        Me.Button03.UseVisualStyleBackColor = False
+        Me.btnRefresh.BackColor = System.Drawing.Color.Lime
+        Me.btnRefresh.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.btnRefresh.Location = New System.Drawing.Point(595, 14)
+        Me.btnRefresh.Name = "btnRefresh"
+        Me.btnRefresh.Size = New System.Drawing.Size(55, 23)
+        Me.btnRefresh.TabIndex = 14
+        Me.btnRefresh.Text = "Refresh"
+        Me.btnRefresh.UseVisualStyleBackColor = False
         '
         'Browser
         '
@@ -188,7 +188,7 @@ Partial Class Browser
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.Color.LightGray
         Me.ClientSize = New System.Drawing.Size(994, 562)
-        Me.Controls.Add(Me.GroupBox1)
+        Me.Controls.Add(Me.grpAddress)
         Me.Controls.Add(Me.MyBrowser)
         Me.Controls.Add(Me.sscBrowser)
         Me.Cursor = System.Windows.Forms.Cursors.Arrow
@@ -198,8 +198,8 @@ Partial Class Browser
         Me.Text = "Dorririo's Web Browser --> Powered by Internet Explorer"
         Me.sscBrowser.ResumeLayout(False)
         Me.sscBrowser.PerformLayout()
-        Me.GroupBox1.ResumeLayout(False)
-        Me.GroupBox1.PerformLayout()
+        Me.grpAddress.ResumeLayout(False)
+        Me.grpAddress.PerformLayout()
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
@@ -208,14 +208,14 @@ Partial Class Browser
     Friend WithEvents sscBrowser As System.Windows.Forms.StatusStrip
     Friend WithEvents pbStatus As System.Windows.Forms.ToolStripProgressBar
     Friend WithEvents lblApplicationStatus As System.Windows.Forms.ToolStripStatusLabel
-    Friend WithEvents Button01 As System.Windows.Forms.Button
-    Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
-    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
-    Friend WithEvents Button07 As System.Windows.Forms.Button
-    Friend WithEvents Button06 As System.Windows.Forms.Button
-    Friend WithEvents Button02 As System.Windows.Forms.Button
-    Friend WithEvents Button05 As System.Windows.Forms.Button
-    Friend WithEvents Button04 As System.Windows.Forms.Button
-    Friend WithEvents Button03 As System.Windows.Forms.Button
+    Friend WithEvents btnGo As System.Windows.Forms.Button
+    Friend WithEvents txtAddress As System.Windows.Forms.TextBox
+    Friend WithEvents grpAddress As System.Windows.Forms.GroupBox
+    Friend WithEvents btnSettings As System.Windows.Forms.Button
+    Friend WithEvents btnPrint As System.Windows.Forms.Button
+    Friend WithEvents btnGoogle As System.Windows.Forms.Button
+    Friend WithEvents btnForward As System.Windows.Forms.Button
+    Friend WithEvents btnBack As System.Windows.Forms.Button
+    Friend WithEvents btnRefresh As System.Windows.Forms.Button
 
 End Class

@@ -9,8 +9,8 @@ Public Class Browser
         Speach("Welcome to Dorririo's Web Browser")
 
         lblApplicationStatus.Text = "Ready"
-        Button04.Enabled = True
-        Button05.Enabled = True
+        btnBack.Enabled = True
+        btnForward.Enabled = True
 
     End Sub
 
@@ -53,46 +53,46 @@ Public Class Browser
             End If
             lblApplicationStatus.Text = "Ready"
             ' The address box shows the address of the page shown, so pressing Go afterwards reloads it.
-            TextBox1.Text = e.Url.ToString
+            txtAddress.Text = e.Url.ToString
             ' Back and forward are disabled after one click and re-enabled here, so each completed
             ' load allows one step either way.
-            Button04.Enabled = True
-            Button05.Enabled = True
-            Speach(TextBox1.Text)
+            btnBack.Enabled = True
+            btnForward.Enabled = True
+            Speach(txtAddress.Text)
 
         End If
     End Sub
 
 
-    Private Sub Button01_Click(ByVal sender As System.Object, _
-ByVal e As System.EventArgs) Handles Button01.Click
-        MyBrowser.Navigate(TextBox1.Text)
+    Private Sub btnGo_Click(ByVal sender As System.Object, _
+ByVal e As System.EventArgs) Handles btnGo.Click
+        MyBrowser.Navigate(txtAddress.Text)
     End Sub
 
-    Private Sub Button02_Click(ByVal sender As System.Object, _
-        ByVal e As System.EventArgs) Handles Button02.Click
+    Private Sub btnGoogle_Click(ByVal sender As System.Object, _
+        ByVal e As System.EventArgs) Handles btnGoogle.Click
         MyBrowser.Navigate("www.Google.ca")
     End Sub
 
-    Private Sub Button03_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button03.Click
+    Private Sub btnRefresh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRefresh.Click
         MyBrowser.Refresh()
     End Sub
 
-    Private Sub Button04_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button04.Click
+    Private Sub btnBack_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBack.Click
         MyBrowser.GoBack()
-        Button04.Enabled = False
+        btnBack.Enabled = False
     End Sub
 
-    Private Sub Button05_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button05.Click
+    Private Sub btnForward_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnForward.Click
         MyBrowser.GoForward()
-        Button05.Enabled = False
+        btnForward.Enabled = False
     End Sub
 
-    Private Sub Button06_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button06.Click
+    Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
         MyBrowser.Print()
     End Sub
 
-    Private Sub Button07_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button07.Click
+    Private Sub btnSettings_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSettings.Click
         setting.Show()
     End Sub
 

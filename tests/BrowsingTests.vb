@@ -15,7 +15,7 @@ Public Class BrowsingTests
     <Fact>
     Public Sub GoogleItCompletesThroughTheErrorPage()
         Browse(Sub(browser)
-                   Press(browser, "Button02")
+                   Press(browser, "btnGoogle")
                    Assert.EndsWith(" - www.google.ca", browser.Text)
                    Assert.Equal("http://www.google.ca/", Address(browser).Text)
                End Sub)
@@ -25,7 +25,7 @@ Public Class BrowsingTests
     Public Sub RefreshFetchesThePageAgain()
         Browse(Sub(browser)
                    Go(browser, Site & "/again")
-                   Press(browser, "Button03")
+                   Press(browser, "btnRefresh")
                    Assert.Equal(2, Hits("/again"))
                End Sub)
     End Sub
@@ -35,12 +35,12 @@ Public Class BrowsingTests
         Browse(Sub(browser)
                    Go(browser, Site & "/first")
                    Go(browser, Site & "/second")
-                   Dim back As Button = Part(Of Button)(browser, "Button04")
+                   Dim back As Button = Part(Of Button)(browser, "btnBack")
                    back.PerformClick()
                    Assert.False(back.Enabled)
                    Assert.True(Until(Function() back.Enabled))
                    Assert.Equal(Site & "/first", Address(browser).Text)
-                   Press(browser, "Button05")
+                   Press(browser, "btnForward")
                    Assert.Equal(Site & "/second", Address(browser).Text)
                End Sub)
     End Sub

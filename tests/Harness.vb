@@ -64,11 +64,11 @@ Public Module Harness
     ' Types the address and presses Go!.
     Public Sub Go(ByVal browser As Browser, ByVal typed As String)
         Address(browser).Text = typed
-        Press(browser, "Button01")
+        Press(browser, "btnGo")
     End Sub
 
     Public Function Address(ByVal browser As Browser) As TextBox
-        Return Part(Of TextBox)(browser, "TextBox1")
+        Return Part(Of TextBox)(browser, "txtAddress")
     End Function
 
     Public Function Hits(ByVal path As String) As Integer

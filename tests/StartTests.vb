@@ -27,7 +27,7 @@ Public Class StartTests
     <Fact>
     Public Sub SettingsOpensItsWindow()
         Browse(Sub(browser)
-                   Part(Of Button)(browser, "Button07").PerformClick()
+                   Part(Of Button)(browser, "btnSettings").PerformClick()
                    Dim window As setting = Application.OpenForms.OfType(Of setting)().Single()
                    Assert.True(window.Visible)
                    Assert.Equal("Settings", window.Text)
