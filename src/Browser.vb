@@ -2,11 +2,11 @@ Public Class Browser
 
 
     Private Sub Browser_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim speak As Object
-        speak = CreateObject("sapi.spvoice")
+        Dim voice As Object
+        voice = CreateObject("sapi.spvoice")
 
-        Speach("")
-        Speach("Welcome to Dorririo's Web Browser")
+        Speak("")
+        Speak("Welcome to Dorririo's Web Browser")
 
         lblApplicationStatus.Text = "Ready"
         btnBack.Enabled = True
@@ -58,7 +58,7 @@ Public Class Browser
             ' load allows one step either way.
             btnBack.Enabled = True
             btnForward.Enabled = True
-            Speach(txtAddress.Text)
+            Speak(txtAddress.Text)
 
         End If
     End Sub
@@ -100,10 +100,10 @@ ByVal e As System.EventArgs) Handles btnGo.Click
     ''' Reads the text aloud through a new SAPI voice object on every call. Speak is late-bound,
     ''' since the voice is held as Object.
     ''' </summary>
-    Public Sub Speach(ByVal speach As String)
-        Dim speak As Object
-        speak = CreateObject("sapi.spvoice")
-        speak.Speak(speach)
+    Public Sub Speak(ByVal text As String)
+        Dim voice As Object
+        voice = CreateObject("sapi.spvoice")
+        voice.Speak(text)
 
     End Sub
 End Class
