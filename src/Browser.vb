@@ -44,11 +44,11 @@ Public Class Browser
 
             'Set the title bar of the main form to the application title and the host of the web page.
             If My.Application.Info.Title <> "" Then
-                Me.Text = My.Application.Info.Title & " - " + e.Url.Host.ToString
+                Me.Text = My.Application.Info.Title & " - " + e.Url.Host
 
             Else
                 ' With no application title set, the assembly name takes its place.
-                Me.Text = System.IO.Path.GetFileNameWithoutExtension(My.Application.Info.AssemblyName) & " - " + e.Url.Host.ToString
+                Me.Text = System.IO.Path.GetFileNameWithoutExtension(My.Application.Info.AssemblyName) & " - " + e.Url.Host
 
             End If
             lblApplicationStatus.Text = "Ready"
